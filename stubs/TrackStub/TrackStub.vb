@@ -3,10 +3,11 @@
 '   GET query?type=<code>&postid=<number> from a tab-separated data file (code, number, time,
 '       context; one event a line), read afresh on each request, newest event first;
 '   GET cer?code=<code> always with a refusal, as the licence service is not rebuilt.
-' Run: mono TrackStub.exe [prefix, default http://127.0.0.1:8750/] [data file, default data.tsv]
+' Run from the project's root: mono stubs/TrackStub/bin/Debug/net48/TrackStub.exe [data file, default
+' stubs/TrackStub/data.tsv] [prefix, default http://127.0.0.1:8750/, where QueryUrl and CerUrl point]
 Public Module TrackStub
     Public Sub Main(ByVal Args() As String)
-        Start(If(Args.Length > 0, Args(0), "http://127.0.0.1:8750/"), If(Args.Length > 1, Args(1), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data.tsv")))
+        Start(If(Args.Length > 1, Args(1), "http://127.0.0.1:8750/"), If(Args.Length > 0, Args(0), "stubs/TrackStub/data.tsv"))
         Console.WriteLine("TrackStub listening; Ctrl+C stops it.")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub
