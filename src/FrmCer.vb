@@ -5,8 +5,7 @@ Public Class FrmCer
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         If TxtCode.Text.Trim = "" Then MsgBox("请输入解锁码") : Exit Sub
         Try
-            Dim Web As New System.Net.WebClient With {.Encoding = System.Text.Encoding.UTF8}
-            Dim Answer = New System.Web.Script.Serialization.JavaScriptSerializer().DeserializeObject(Web.DownloadString(ConfigurationManager.AppSettings("CerUrl") & "?code=" & Uri.EscapeDataString(TxtCode.Text.Trim)))
+            Dim Answer = AskJson(ConfigurationManager.AppSettings("CerUrl") & "?code=" & Uri.EscapeDataString(TxtCode.Text.Trim))
             If Answer("status") = "200" Then
                 Certificated = 1 : FrmStart.SaveConfig() : Me.Close() : Exit Sub
             End If

@@ -39,6 +39,14 @@ Module Module1
     End Sub
 
     ''' <summary>
+    ''' Gets Url and reads its UTF-8 JSON answer, as the tracking and the licence service send it.
+    ''' </summary>
+    Public Function AskJson(ByVal Url As String) As Object
+        Dim Web As New System.Net.WebClient With {.Encoding = System.Text.Encoding.UTF8}
+        Return New System.Web.Script.Serialization.JavaScriptSerializer().DeserializeObject(Web.DownloadString(Url))
+    End Function
+
+    ''' <summary>
     ''' Queries the tracking service for slot ID and shows the answer in FrmMain and an open FrmEdit.
     ''' Returns True when the newest event changed.
     ''' </summary>
@@ -47,8 +55,7 @@ Module Module1
         Dim Edit As FrmEdit = Application.OpenForms("FrmEdit")
         PushToWeb = False
         Try
-            Dim Web As New System.Net.WebClient With {.Encoding = System.Text.Encoding.UTF8}
-            Dim Answer = New System.Web.Script.Serialization.JavaScriptSerializer().DeserializeObject(Web.DownloadString(ConfigurationManager.AppSettings("QueryUrl") & "?type=" & Uri.EscapeDataString(Slot("Com", ID)) & "&postid=" & Uri.EscapeDataString(Slot("No", ID))))
+            Dim Answer = AskJson(ConfigurationManager.AppSettings("QueryUrl") & "?type=" & Uri.EscapeDataString(Slot("Com", ID)) & "&postid=" & Uri.EscapeDataString(Slot("No", ID)))
             If Answer("status") <> "200" Then Throw New Exception(Answer("message"))
             ' The service sends the newest event first; the file keeps the oldest first.
             Dim Lines As New List(Of String)
