@@ -69,7 +69,7 @@ Public Class FrmEdit
     ''' Shows only slot 1 plus the unlock link when Certificated is 0, and all five slots when it is
     ''' 1.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A failing statement, including one raised inside RefreshTxt, is skipped and the other
         ' slots still load.
         On Error Resume Next
