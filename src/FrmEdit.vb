@@ -242,28 +242,28 @@ Public Class FrmEdit
     ''' </summary>
     Private Sub BtnCopy1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCopy1.Click
         On Error Resume Next
-        My.Computer.Clipboard.SetData(DataFormats.Text.ToString, No1)
+        My.Computer.Clipboard.SetData(DataFormats.Text, No1)
         ' The label stays "复制成功!" until the form is closed, because nothing sets it back.
         BtnCopy1.Text = "复制成功!"
     End Sub
     Private Sub BtnCopy2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCopy2.Click
         On Error Resume Next
-        My.Computer.Clipboard.SetData(DataFormats.Text.ToString, No2)
+        My.Computer.Clipboard.SetData(DataFormats.Text, No2)
         BtnCopy2.Text = "复制成功!"
     End Sub
     Private Sub BtnCopy3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCopy3.Click
         On Error Resume Next
-        My.Computer.Clipboard.SetData(DataFormats.Text.ToString, No3)
+        My.Computer.Clipboard.SetData(DataFormats.Text, No3)
         BtnCopy3.Text = "复制成功!"
     End Sub
     Private Sub BtnCopy4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCopy4.Click
         On Error Resume Next
-        My.Computer.Clipboard.SetData(DataFormats.Text.ToString, No4)
+        My.Computer.Clipboard.SetData(DataFormats.Text, No4)
         BtnCopy4.Text = "复制成功!"
     End Sub
     Private Sub BtnCopy5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCopy5.Click
         On Error Resume Next
-        My.Computer.Clipboard.SetData(DataFormats.Text.ToString, No5)
+        My.Computer.Clipboard.SetData(DataFormats.Text, No5)
         BtnCopy5.Text = "复制成功!"
     End Sub
     Private Sub BtnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBack.Click
