@@ -103,10 +103,10 @@ Public Class FrmEdit
             Else : Kill(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ID1.txt")
             End If
             G1.Text = "暂无物流信息" : Txt1.Text = "" : G1.Enabled = False
-            ' The fields are emptied before SaveTicktes(1) so that the saved state shows the slot
+            ' The fields are emptied before SaveTickets(1) so that the saved state shows the slot
             ' as free.
             Com1 = "" : ComT1 = "" : No1 = "" : Lastest1 = "" : StartTime1 = "" : Remark1 = ""
-            FrmStart.SaveTicktes(1)
+            FrmStart.SaveTickets(1)
             Info1 = ""
             ' The main window text is the Info fields of all five slots joined together. Clearing
             ' Info1 first drops this slot's part.
@@ -124,7 +124,7 @@ Public Class FrmEdit
     End Sub
 
     ''' <summary>
-    ''' Same steps as BtnDel1_Click, for slot 2, ID2.txt and SaveTicktes(2).
+    ''' Same steps as BtnDel1_Click, for slot 2, ID2.txt and SaveTickets(2).
     ''' </summary>
     Private Sub BtnDel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDel2.Click
         On Error Resume Next
@@ -134,7 +134,7 @@ Public Class FrmEdit
             End If
             G2.Text = "暂无物流信息" : Txt2.Text = "" : G2.Enabled = False
             Com2 = "" : ComT2 = "" : No2 = "" : Lastest2 = "" : StartTime2 = "" : Remark2 = ""
-            FrmStart.SaveTicktes(2)
+            FrmStart.SaveTickets(2)
             Info2 = ""
             AllInfo = Info1 & Info2 & Info3 & Info4 & Info5
             If AllInfo = "" Then
@@ -156,7 +156,7 @@ Public Class FrmEdit
             End If
             G3.Text = "暂无物流信息" : Txt3.Text = "" : G3.Enabled = False
             Com3 = "" : ComT3 = "" : No3 = "" : Lastest3 = "" : StartTime3 = "" : Remark3 = ""
-            FrmStart.SaveTicktes(3)
+            FrmStart.SaveTickets(3)
             Info3 = ""
             AllInfo = Info1 & Info2 & Info3 & Info4 & Info5
             If AllInfo = "" Then
@@ -178,7 +178,7 @@ Public Class FrmEdit
             End If
             G4.Text = "暂无物流信息" : Txt4.Text = "" : G4.Enabled = False
             Com4 = "" : ComT4 = "" : No4 = "" : Lastest4 = "" : StartTime4 = "" : Remark4 = ""
-            FrmStart.SaveTicktes(4)
+            FrmStart.SaveTickets(4)
             Info4 = ""
             AllInfo = Info1 & Info2 & Info3 & Info4 & Info5
             If AllInfo = "" Then
@@ -200,7 +200,7 @@ Public Class FrmEdit
             End If
             G5.Text = "暂无物流信息" : Txt5.Text = "" : G5.Enabled = False
             Com5 = "" : ComT5 = "" : No5 = "" : Lastest5 = "" : StartTime5 = "" : Remark5 = ""
-            FrmStart.SaveTicktes(5)
+            FrmStart.SaveTickets(5)
             Info5 = ""
             AllInfo = Info1 & Info2 & Info3 & Info4 & Info5
             If AllInfo = "" Then

@@ -47,7 +47,7 @@ Public Class FrmMain
         SetSlot("Com", ID, Codes(CbCom.SelectedIndex)) : SetSlot("ComT", ID, CbCom.Text)
         SetSlot("No", ID, TxtNo.Text.Trim) : SetSlot("Remark", ID, TxtRemark.Text)
         SetSlot("StartTime", ID, Format(Now, "yyyy-MM-dd HH:mm")) : SetSlot("Lastest", ID, "")
-        FrmStart.SaveTicktes(ID)
+        FrmStart.SaveTickets(ID)
         PushToWeb(ID)
         TxtNo.Text = "" : TxtRemark.Text = ""
     End Sub

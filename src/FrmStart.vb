@@ -1,7 +1,7 @@
 Public Class FrmStart
     Inherits System.Windows.Forms.Form
 
-    ' The fields SaveTicktes keeps for each slot.
+    ' The fields SaveTickets keeps for each slot.
     Private Shared ReadOnly Fields() As String = {"Com", "ComT", "No", "Lastest", "StartTime", "Remark"}
 
     ''' <summary>
@@ -31,7 +31,7 @@ Public Class FrmStart
         SaveSetting("ChaKuaiDi", "Config", "CheckTime", CheckTime)
     End Sub
 
-    Public Shared Sub SaveTicktes(ByVal ID As Byte)
+    Public Shared Sub SaveTickets(ByVal ID As Byte)
         For Each Name As String In Fields
             SaveSetting("ChaKuaiDi", "ID" & ID, Name, Slot(Name, ID))
         Next

@@ -64,7 +64,7 @@ Module Module1
             Next
             System.IO.File.WriteAllLines(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ID" & ID & ".txt", Lines, System.Text.Encoding.GetEncoding("gb2312"))
             If Lines(Lines.Count - 1) <> Slot("Lastest", ID) Then
-                SetSlot("Lastest", ID, Lines(Lines.Count - 1)) : FrmStart.SaveTicktes(ID) : PushToWeb = True
+                SetSlot("Lastest", ID, Lines(Lines.Count - 1)) : FrmStart.SaveTickets(ID) : PushToWeb = True
             End If
             SetSlot("Info", ID, Head & Slot("Lastest", ID) & vbNewLine & vbNewLine)
             LastCheck = Format(Now, "yyyy-MM-dd HH:mm:ss") : FrmStart.SaveLastCheck()

@@ -4,7 +4,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartReadsTheSavedStateAndTheMainWindowShowsIt()
         UseSound = 1 : CheckIntv = 1 : CheckTime = 1800 : FrmStart.SaveConfig()
-        Com1 = "shunfeng" : ComT1 = "顺丰速运" : No1 = "SF1" : Remark1 = "书" : FrmStart.SaveTicktes(1)
+        Com1 = "shunfeng" : ComT1 = "顺丰速运" : No1 = "SF1" : Remark1 = "书" : FrmStart.SaveTickets(1)
         UseSound = 0 : CheckIntv = 3 : CheckTime = 7200 : Com1 = "" : No1 = ""
 
         Forms.FrmStart.Show()
